@@ -1,0 +1,155 @@
+' Stand-in for ComponentOne's C1.Win.C1FlexGrid grid, which no package registry serves: a small
+' grid on WinForms' DataGridView with only the members this program uses. Row 0 is the header
+' row and column 0 the fixed column (the row headers), so data rows and columns start at 1.
+' ColumnInfo has a plain format of its own: one entry a column from column 1 on, entries split by
+' "|", each "name,caption,width"; a column shows the DataSource field of its name. StyleInfo is
+' the cells' font as FontConverter text, such as "MS UI Gothic, 9pt".
+
+Public Enum AllowDraggingEnum
+    None
+    Columns
+End Enum
+
+Public Enum ScrollFlags
+    None
+    DelayedScroll
+End Enum
+
+Public Enum SelectionModeEnum
+    Cell
+    Row
+End Enum
+
+Public Enum ShowThemedHeadersEnum
+    None
+    Columns
+End Enum
+
+Public Class RowColEventArgs
+    Inherits EventArgs
+
+    Public ReadOnly Row As Integer
+    Public ReadOnly Col As Integer
+
+    Public Sub New(ByVal row As Integer, ByVal col As Integer)
+        Me.Row = row
+        Me.Col = col
+    End Sub
+End Class
+
+Public Delegate Sub RowColEventHandler(ByVal sender As Object, ByVal e As RowColEventArgs)
+
+''' <summary>A grid column; a cell whose value is a key of DataMap shows that key's text.</summary>
+Public Class Column
+    Inherits DataGridViewTextBoxColumn
+
+    Public Property DataMap As IDictionary
+End Class
+
+''' <summary>The grid's rows, the header row (row 0) counted.</summary>
+Public Class RowCollection
+    Private ReadOnly m_Grid As DataGridView
+
+    Friend Sub New(ByVal grid As DataGridView)
+        m_Grid = grid
+    End Sub
+
+    Public ReadOnly Property Count As Integer
+        Get
+            Return m_Grid.Rows.Count + 1
+        End Get
+    End Property
+
+    Public Property DefaultSize As Integer
+        Get
+            Return m_Grid.RowTemplate.Height
+        End Get
+        Set(ByVal value As Integer)
+            m_Grid.RowTemplate.Height = value
+        End Set
+    End Property
+End Class
+
+Public Class C1FlexGrid
+    Inherits DataGridView
+
+    Public Event AfterEdit As RowColEventHandler
+
+    Private m_ColumnInfo As String
+    Private m_StyleInfo As String
+
+    Public Sub New()
+        AllowUserToAddRows = False
+        Rows = New RowCollection(Me)
+    End Sub
+
+    Public Property AllowDragging As AllowDraggingEnum
+    Public Property ScrollOptions As ScrollFlags
+    Public Property ShowThemedHeaders As ShowThemedHeadersEnum
+    Public Shadows ReadOnly Property Rows As RowCollection
+
+    Public Property ColumnInfo As String
+        Get
+            Return m_ColumnInfo
+        End Get
+        Set(ByVal value As String)
+            m_ColumnInfo = value
+            Columns.Clear()
+            For Each entry As String In value.Split("|"c)
+                Dim parts() As String = entry.Split(","c)
+                Columns.Add(New Column With {.Name = parts(0), .DataPropertyName = parts(0), .HeaderText = parts(1), .Width = CInt(parts(2))})
+            Next
+        End Set
+    End Property
+
+    Public Property StyleInfo As String
+        Get
+            Return m_StyleInfo
+        End Get
+        Set(ByVal value As String)
+            m_StyleInfo = value
+            DefaultCellStyle.Font = CType(New FontConverter().ConvertFromInvariantString(value), Font)
+        End Set
+    End Property
+
+    Public Shadows Property SelectionMode As SelectionModeEnum
+        Get
+            Return If(MyBase.SelectionMode = DataGridViewSelectionMode.FullRowSelect, SelectionModeEnum.Row, SelectionModeEnum.Cell)
+        End Get
+        Set(ByVal value As SelectionModeEnum)
+            MyBase.SelectionMode = If(value = SelectionModeEnum.Row, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
+        End Set
+    End Property
+
+    Public ReadOnly Property Cols(ByVal name As String) As Column
+        Get
+            Return CType(Columns(name), Column)
+        End Get
+    End Property
+
+    ''' <summary>The stored value of a cell of a data row, not the text it shows.</summary>
+    Default Public Shadows ReadOnly Property Item(ByVal row As Integer, ByVal colName As String) As Object
+        Get
+            Return MyBase.Rows(row - 1).Cells(colName).Value
+        End Get
+    End Property
+
+    ''' <summary>Where the cell is on the grid; empty while it is scrolled out of sight.</summary>
+    Public Function GetCellRect(ByVal row As Integer, ByVal col As Integer) As Rectangle
+        Return GetCellDisplayRectangle(col - 1, row - 1, False)
+    End Function
+
+    Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+        MyBase.OnCellFormatting(e)
+        Dim col As Column = TryCast(Columns(e.ColumnIndex), Column)
+        If col IsNot Nothing AndAlso col.DataMap IsNot Nothing AndAlso e.Value IsNot Nothing AndAlso col.DataMap.Contains(e.Value) Then
+            e.Value = col.DataMap(e.Value)
+            e.FormattingApplied = True
+        End If
+    End Sub
+
+    Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+        MyBase.OnCellEndEdit(e)
+        RaiseEvent AfterEdit(Me, New RowColEventArgs(e.RowIndex + 1, e.ColumnIndex + 1))
+    End Sub
+End Class

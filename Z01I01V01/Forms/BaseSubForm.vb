@@ -29,6 +29,24 @@ Namespace Forms
             MyBase.OnLoad(e)
         End Sub
 
+        ''' <summary>
+        ''' Stacks every control again as its place in Controls says, the first on top: Mono's X11
+        ''' driver can leave a control that was added later over the earlier ones.
+        ''' </summary>
+        Protected Overrides Sub OnShown(ByVal e As EventArgs)
+            RestackControls(Me)
+            MyBase.OnShown(e)
+        End Sub
+
+        Private Shared Sub RestackControls(ByVal parent As Control)
+            Dim children(parent.Controls.Count - 1) As Control
+            parent.Controls.CopyTo(children, 0)
+            For i As Integer = children.Length - 1 To 0 Step -1
+                children(i).BringToFront()
+                RestackControls(children(i))
+            Next
+        End Sub
+
     End Class
 
 End Namespace

@@ -3,7 +3,7 @@
 ' row and column 0 the fixed column (the row headers), so data rows and columns start at 1.
 ' ColumnInfo has a plain format of its own: one entry a column from column 1 on, entries split by
 ' "|", each "name,caption,width"; a column shows the DataSource field of its name. StyleInfo is
-' the cells' font as FontConverter text, such as "MS UI Gothic, 9pt".
+' kept as given and not applied.
 
 Public Enum AllowDraggingEnum
     None
@@ -76,7 +76,6 @@ Public Class C1FlexGrid
     Public Event AfterEdit As RowColEventHandler
 
     Private m_ColumnInfo As String
-    Private m_StyleInfo As String
 
     Public Sub New()
         AllowUserToAddRows = False
@@ -86,6 +85,7 @@ Public Class C1FlexGrid
     Public Property AllowDragging As AllowDraggingEnum
     Public Property ScrollOptions As ScrollFlags
     Public Property ShowThemedHeaders As ShowThemedHeadersEnum
+    Public Property StyleInfo As String
     Public Shadows ReadOnly Property Rows As RowCollection
 
     Public Property ColumnInfo As String
@@ -99,16 +99,6 @@ Public Class C1FlexGrid
                 Dim parts() As String = entry.Split(","c)
                 Columns.Add(New Column With {.Name = parts(0), .DataPropertyName = parts(0), .HeaderText = parts(1), .Width = CInt(parts(2))})
             Next
-        End Set
-    End Property
-
-    Public Property StyleInfo As String
-        Get
-            Return m_StyleInfo
-        End Get
-        Set(ByVal value As String)
-            m_StyleInfo = value
-            DefaultCellStyle.Font = CType(New FontConverter().ConvertFromInvariantString(value), Font)
         End Set
     End Property
 

@@ -126,7 +126,18 @@ Public Class C1FlexGrid
 
     ''' <summary>Where the cell is on the grid; empty while it is scrolled out of sight.</summary>
     Public Function GetCellRect(ByVal row As Integer, ByVal col As Integer) As Rectangle
-        Return GetCellDisplayRectangle(col - 1, row - 1, False)
+        Dim top As Integer = ColumnHeadersHeight
+        For index As Integer = FirstDisplayedScrollingRowIndex To row - 2
+            top += MyBase.Rows(index).Height
+        Next
+        If row - 1 < FirstDisplayedScrollingRowIndex OrElse top >= ClientSize.Height Then
+            Return Rectangle.Empty
+        End If
+        Dim left As Integer = RowHeadersWidth - HorizontalScrollingOffset
+        For index As Integer = 0 To col - 2
+            left += Columns(index).Width
+        Next
+        Return New Rectangle(left, top, Columns(col - 1).Width, MyBase.Rows(row - 1).Height)
     End Function
 
     Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)

@@ -1,0 +1,77 @@
+Imports Xunit
+
+''' <summary>Jobs 3 and 4: the freight products and login users grids.</summary>
+Public Class GridTests
+
+    Private Const Origin As String = "INSERT INTO T070MemberFarDic VALUES ('M0000001', '0001', 'F1', '東京', 20000101, 20991231)"
+
+    Private Shared Function Product(ByVal origin As String, ByVal code As String, ByVal fromYmd As String, ByVal toYmd As String) As String
+        Return $"INSERT INTO T070MemberFarPdtDic VALUES ('M0000001', '0001', '{origin}', '{code}', '01', '002', '3', '4', {fromYmd}, {toYmd})"
+    End Function
+
+    Private Shared Function LoginUser(ByVal id As String, ByVal siten As String, ByVal syu As String) As String
+        Return $"INSERT INTO T070MemberLinDic VALUES ('M0000001', '0001', '{id}', 20000101, 20991231, '{id}名', 'F1', '{siten}', '{syu}', '', '', '', '')"
+    End Function
+
+    <Fact>
+    Public Sub FreightGridListsTodaysProductsWithJoinedBiz32()
+        MakeDatabase(Origin, Product("F1", "P1", Yesterday, Tomorrow), Product("F1", "P2", Yesterday, Tomorrow),
+                     "INSERT INTO T070CodMst VALUES ('ラベル印字商品コード', 'P1', '宅配便', ''), ('ラベル印字商品コード', 'P2', 'クール便', '')")
+        RunProgram(Sub(frm)
+                       Assert.Equal(3, frm.frgGrid1.Rows.Count)
+                       Assert.Equal("東京", frm.frgGrid1(1, "mot_far_nm"))
+                       Assert.Equal("宅配便", frm.frgGrid1(1, "kamotsu_sho_name"))
+                       Assert.Equal("クール便", frm.frgGrid1(2, "kamotsu_sho_name"))
+                       Assert.Equal("01-002-3-4", frm.frgGrid1(2, "biz32"))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FreightGridLeavesOutProductsNotValidTodayOrWithoutCode()
+        MakeDatabase($"INSERT INTO T070MemberFarDic VALUES ('M0000001', '0001', 'F1', '東京', {Today}, {Today})",
+                     $"INSERT INTO T070MemberFarDic VALUES ('M0000001', '0001', 'F2', '大阪', 20000101, {Yesterday})",
+                     Product("F1", "P1", Today, Today), Product("F1", "P2", Tomorrow, "20991231"),
+                     Product("F1", "P3", "20000101", Yesterday), Product("F2", "P4", Today, Today), Product("F1", "P9", Today, Today),
+                     "INSERT INTO T070CodMst VALUES ('ラベル印字商品コード', 'P1', '', ''), ('ラベル印字商品コード', 'P2', '', ''), " &
+                     "('ラベル印字商品コード', 'P3', '', ''), ('ラベル印字商品コード', 'P4', '', ''), ('支店連携可否区分', 'P9', '', '')")
+        RunProgram(Sub(frm)
+                       Assert.Equal(2, frm.frgGrid1.Rows.Count)
+                       Assert.Equal("P1", frm.frgGrid1(1, "kamotsu_sho_cd"))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoginGridShowsCodeNamesAndTwoButtonsARow()
+        MakeDatabase(Origin, LoginUser("U001", "1", "0"), LoginUser("U002", "0", "1"),
+                     "INSERT INTO T070CodMst VALUES ('支店連携可否区分', '0', '', '不可'), ('支店連携可否区分', '1', '', '可'), " &
+                     "('出荷先発行可否区分', '0', '', 'しない'), ('出荷先発行可否区分', '1', '', 'する')")
+        RunProgram(Sub(frm)
+                       Dim cells As DataGridViewRowCollection = CType(frm.frgGrid2, DataGridView).Rows
+                       Assert.Equal(3, frm.frgGrid2.Rows.Count)
+                       Assert.Equal("1", frm.frgGrid2(1, "siten_ren_kahi_kbn"))
+                       Assert.Equal({"可", "しない", "不可", "する"},
+                                    {cells(0).Cells("siten_ren_kahi_kbn").FormattedValue, cells(0).Cells("syu_print_kahi_kbn").FormattedValue,
+                                     cells(1).Cells("siten_ren_kahi_kbn").FormattedValue, cells(1).Cells("syu_print_kahi_kbn").FormattedValue})
+                       For row As Integer = 1 To 2
+                           Dim buttons As List(Of Button) = RowButtons(frm, row)
+                           Assert.Equal({"参照", "参照"}, buttons.Select(Function(b) b.Text))
+                           Assert.Equal(frm.frgGrid2.GetCellRect(row, 1), buttons(0).Bounds)
+                           Assert.Equal(frm.frgGrid2.GetCellRect(row, 2), buttons(1).Bounds)
+                       Next
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoginGridButtonsFollowTheGridWhenItScrolls()
+        MakeDatabase(Enumerable.Range(1, 9).Select(Function(i) LoginUser("U00" & i, "1", "1")).Concat({Origin}).ToArray())
+        RunProgram(Sub(frm)
+                       Assert.False(RowButtons(frm, 7)(0).Visible)
+                       CType(frm.frgGrid2, DataGridView).FirstDisplayedScrollingRowIndex = 5
+                       frm.frgGrid2.Refresh()
+                       Assert.False(RowButtons(frm, 1)(0).Visible)
+                       Assert.True(RowButtons(frm, 7)(1).Visible)
+                       Assert.Equal(frm.frgGrid2.GetCellRect(7, 2), RowButtons(frm, 7)(1).Bounds)
+                   End Sub)
+    End Sub
+
+End Class

@@ -55,8 +55,7 @@ Public Class GridTests
                        For row As Integer = 1 To 2
                            Dim buttons As List(Of Button) = RowButtons(frm, row)
                            Assert.Equal({"参照", "参照"}, buttons.Select(Function(b) b.Text))
-                           Assert.Equal(frm.frgGrid2.GetCellRect(row, 1), buttons(0).Bounds)
-                           Assert.Equal(frm.frgGrid2.GetCellRect(row, 2), buttons(1).Bounds)
+                           Assert.Equal({$"{row - 1},0", $"{row - 1},1"}, CellsUnder(frm, buttons))
                        Next
                    End Sub)
     End Sub
@@ -65,13 +64,20 @@ Public Class GridTests
     Public Sub LoginGridButtonsFollowTheGridWhenItScrolls()
         MakeDatabase(Enumerable.Range(1, 9).Select(Function(i) LoginUser("U00" & i, "1", "1")).Concat({Origin}).ToArray())
         RunProgram(Sub(frm)
-                       Assert.False(RowButtons(frm, 7)(0).Visible)
-                       CType(frm.frgGrid2, DataGridView).FirstDisplayedScrollingRowIndex = 5
-                       frm.frgGrid2.Refresh()
+                       Dim grid As DataGridView = frm.frgGrid2
+                       Assert.False(RowButtons(frm, 9)(0).Visible)
+                       grid.CurrentCell = grid.Rows(8).Cells("login_user_id")
+                       grid.Refresh()
                        Assert.False(RowButtons(frm, 1)(0).Visible)
-                       Assert.True(RowButtons(frm, 7)(1).Visible)
-                       Assert.Equal(frm.frgGrid2.GetCellRect(7, 2), RowButtons(frm, 7)(1).Bounds)
+                       Assert.True(RowButtons(frm, 9).All(Function(b) b.Visible))
+                       Assert.Equal({"8,0", "8,1"}, CellsUnder(frm, RowButtons(frm, 9)))
                    End Sub)
     End Sub
+
+    ''' <summary>The grid cell (row index, column index) under each button, as the grid lays them out.</summary>
+    Private Shared Function CellsUnder(ByVal frm As MemberDataEditForm, ByVal buttons As List(Of Button)) As IEnumerable(Of String)
+        Return buttons.Select(Function(b) CType(frm.frgGrid2, DataGridView).HitTest(b.Left + 1, b.Top + 1)) _
+                      .Select(Function(hit) $"{hit.RowIndex},{hit.ColumnIndex}")
+    End Function
 
 End Class

@@ -126,11 +126,18 @@ Public Class C1FlexGrid
 
     ''' <summary>Where the cell is on the grid; empty while it is scrolled out of sight.</summary>
     Public Function GetCellRect(ByVal row As Integer, ByVal col As Integer) As Rectangle
+        ' Rows scroll whole: the first row shown is the one the scrolling offset falls in.
+        Dim first As Integer = 0
+        Dim firstTop As Integer = 0
+        Do While first < MyBase.Rows.Count - DisplayedRowCount(False) AndAlso VerticalScrollingOffset >= firstTop + MyBase.Rows(first).Height
+            firstTop += MyBase.Rows(first).Height
+            first += 1
+        Loop
         Dim top As Integer = ColumnHeadersHeight
-        For index As Integer = FirstDisplayedScrollingRowIndex To row - 2
+        For index As Integer = first To row - 2
             top += MyBase.Rows(index).Height
         Next
-        If row - 1 < FirstDisplayedScrollingRowIndex OrElse top >= ClientSize.Height Then
+        If row - 1 < first OrElse top >= ClientSize.Height Then
             Return Rectangle.Empty
         End If
         Dim left As Integer = RowHeadersWidth - HorizontalScrollingOffset

@@ -126,7 +126,8 @@ Public Class C1FlexGrid
 
     ''' <summary>Where the cell is on the grid; empty while it is scrolled out of sight.</summary>
     Public Function GetCellRect(ByVal row As Integer, ByVal col As Integer) As Rectangle
-        ' Rows scroll whole: the first row shown is the one the scrolling offset falls in.
+        ' Rows scroll whole: the first row shown is the one the scrolling offset falls in, but no
+        ' later than the one that still fills the view down to the last row.
         Dim first As Integer = 0
         Dim firstTop As Integer = 0
         Do While first < MyBase.Rows.Count - DisplayedRowCount(False) AndAlso VerticalScrollingOffset >= firstTop + MyBase.Rows(first).Height

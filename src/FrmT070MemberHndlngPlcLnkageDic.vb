@@ -12,10 +12,6 @@ Public Class FrmT070MemberHndlngPlcLnkageDic
     Private ReadOnly m_PcId As String
     Private ReadOnly m_LoginUserId As String
 
-    Public Sub New()
-        Me.New(String.Empty, String.Empty, String.Empty)
-    End Sub
-
     Public Sub New(ByVal argMemberId As String, ByVal argPcId As String, ByVal argLoginUserId As String)
         m_MemberId = argMemberId
         m_PcId = argPcId

@@ -370,9 +370,9 @@ Public Class MemberDataFunctions
     Public Function GetGriMemberHndlngPlcLnkageDicData(ByVal iRow As Integer) As DataTable
         Dim dt As DataTable
         Dim dr As DataRow
-        dt = InitMemberFarPdtDataTable()
+        dt = InitMemberBchShpLnkageDicDataTable()
         dr = dt.NewRow()
-        With FrmT070MemberBchShpLnkageDic.frgGrid
+        With frmMBSLD.frgGrid
             dr.Item("com_member_id") = .Item(iRow, "com_member_id")
             dr.Item("com_pc_id") = .Item(iRow, "com_pc_id")
             dr.Item("login_user_id") = .Item(iRow, "login_user_id")
@@ -409,8 +409,8 @@ Public Class MemberDataFunctions
 
 
     ''' <summary>
-    ''' Unlike the other Empty methods, this row carries only the five linkage code columns and
-    ''' no member, PC, user or date stamps.
+    ''' Unlike the other Empty methods, this row fills only the five linkage code columns and
+    ''' stamps no member, PC, user or date.
     ''' </summary>
     Public Function EmptyMemberBchShpLnkageDicDataRow() As DataTable
         Dim dt As DataTable
@@ -431,7 +431,7 @@ Public Class MemberDataFunctions
     End Function
 
     ''' <summary>
-    ''' The caller's table needs the five columns from InitMemberBchShpLnkageDicDataTable. Extra
+    ''' The caller's table needs the five linkage code columns from InitMemberBchShpLnkageDicDataTable. Extra
     ''' columns in that table are left DBNull in the new row.
     ''' </summary>
     Public Function EmptyMemberBchShpLnkageDicDataRow(ByVal dt As DataTable) As DataTable
@@ -451,16 +451,37 @@ Public Class MemberDataFunctions
     End Function
 
     ''' <summary>
-    ''' Defines only five String columns. Any other column name used with this table throws
-    ''' ArgumentException.
+    ''' Defines the String columns of a branch-shop link row, as GetGriMemberHndlngPlcLnkageDicData
+    ''' copies it from the grid.
     ''' </summary>
     Public Function InitMemberBchShpLnkageDicDataTable() As DataTable
         Dim dt As DataTable = New DataTable
+        dt.Columns.Add("com_member_id")
+        dt.Columns.Add("com_pc_id")
+        dt.Columns.Add("login_user_id")
         dt.Columns.Add("lin_shop_cop_cd")
         dt.Columns.Add("lin_shop_cd")
+        dt.Columns.Add("apl_stt_ymd")
+        dt.Columns.Add("apl_tmt_ymd")
+        dt.Columns.Add("lin_shop_print_xst")
+        dt.Columns.Add("lin_shop_nm")
         dt.Columns.Add("biz32_a")
         dt.Columns.Add("biz32_b")
         dt.Columns.Add("biz32_c")
+        dt.Columns.Add("biz32_d")
+        dt.Columns.Add("biz32_e")
+        dt.Columns.Add("saki_zip")
+        dt.Columns.Add("saki_adr1")
+        dt.Columns.Add("saki_adr2")
+        dt.Columns.Add("saki_adr3")
+        dt.Columns.Add("saki_nm1")
+        dt.Columns.Add("saki_nm2")
+        dt.Columns.Add("saki_keisho_kbn")
+        dt.Columns.Add("saki_tel")
+        dt.Columns.Add("toroku_ymd")
+        dt.Columns.Add("koshin_ymd")
+        dt.Columns.Add("koshin_login_group_id")
+        dt.Columns.Add("koshin_login_user_id")
 
         Return dt
     End Function
@@ -470,7 +491,7 @@ Public Class MemberDataFunctions
         Dim dr As DataRow
         dt = InitMemberHndlngPlcLnkageDicDataTable()
         dr = dt.NewRow()
-        With FrmT070MemberHndlngPlcLnkageDic.frgGrid
+        With frmMHPLD.frgGrid
             dr.Item("com_member_id") = .Item(iRow, "com_member_id")
             dr.Item("com_pc_id") = .Item(iRow, "com_pc_id")
             dr.Item("login_user_id") = .Item(iRow, "login_user_id")

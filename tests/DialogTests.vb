@@ -22,8 +22,12 @@ Public Class DialogTests
         MakeDatabase(Users.Concat({Shop("0001", "U001", "S1", "20991231"), Shop("0001", "U002", "S2", Today),
                                    Shop("0001", "U002", "S3", Yesterday), Shop("0002", "U002", "S4", "20991231")}).ToArray())
         RunProgram(Sub(frm)
-                       Dim rows As DataTable = ReadDialog(Of FrmT070MemberBchShpLnkageDic)(RowButtons(frm, 2)(0))
+                       Dim copied As DataTable = Nothing
+                       Dim rows As DataTable = ReadDialog(Of FrmT070MemberBchShpLnkageDic)(RowButtons(frm, 2)(0),
+                           Sub(dlg) copied = New MemberDataFunctions(dlg).GetGriMemberHndlngPlcLnkageDicData(1))
                        Assert.Equal({"S2"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("lin_shop_cd")))
+                       ' MemberDataFunctions copies a listed row out of the dialog that shows it.
+                       Assert.Equal({"C1", "S2", "支店"}, {copied.Rows(0)("lin_shop_cop_cd"), copied.Rows(0)("lin_shop_cd"), copied.Rows(0)("lin_shop_nm")})
                    End Sub)
     End Sub
 
@@ -31,8 +35,11 @@ Public Class DialogTests
     Public Sub SecondButtonListsTheHandlingPlacesOfItsRowsUserInDisplayOrder()
         MakeDatabase(Users.Concat({Place("U001", "X1", 2), Place("U001", "X2", 1), Place("U002", "X3", 3), Place("U001", "X4", 3)}).ToArray())
         RunProgram(Sub(frm)
-                       Dim rows As DataTable = ReadDialog(Of FrmT070MemberHndlngPlcLnkageDic)(RowButtons(frm, 1)(1))
+                       Dim copied As DataTable = Nothing
+                       Dim rows As DataTable = ReadDialog(Of FrmT070MemberHndlngPlcLnkageDic)(RowButtons(frm, 1)(1),
+                           Sub(dlg) copied = New MemberDataFunctions(dlg).GetGridMemberBchShpLnkageDicData(1))
                        Assert.Equal({"X2", "X1", "X4"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("syu_login_user_id")))
+                       Assert.Equal("X2", copied.Rows(0)("syu_login_user_id"))
                    End Sub)
     End Sub
 

@@ -54,20 +54,32 @@ Friend Module Program
         End If
     End Sub
 
-    ''' <summary>Clicks a button that opens a dialog and gives back the rows its grid lists.</summary>
-    Function ReadDialog(Of T As Form)(ByVal button As Button) As DataTable
+    ''' <summary>
+    ''' Clicks a button that opens a dialog, runs check on the dialog if one is given, and gives
+    ''' back the rows its grid lists.
+    ''' </summary>
+    Function ReadDialog(Of T As Form)(ByVal button As Button, Optional ByVal check As Action(Of T) = Nothing) As DataTable
         Dim rows As DataTable = Nothing
+        Dim failure As Exception = Nothing
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick,
                 Sub()
                     For Each dlg As T In Application.OpenForms.OfType(Of T).ToList()
                         rows = CType(dlg.Controls.OfType(Of DataGridView).Single().DataSource, DataTable)
+                        Try
+                            check?.Invoke(dlg)
+                        Catch ex As Exception
+                            failure = ex
+                        End Try
                         dlg.Close()
                     Next
                 End Sub
             timer.Start()
             button.PerformClick()
         End Using
+        If failure IsNot Nothing Then
+            ExceptionDispatchInfo.Capture(failure).Throw()
+        End If
         Return rows
     End Function
 

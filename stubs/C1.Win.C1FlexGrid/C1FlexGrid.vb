@@ -2,8 +2,8 @@
 ' grid on WinForms' DataGridView with only the members this program uses. Row 0 is the header
 ' row and column 0 the fixed column (the row headers), so data rows and columns start at 1.
 ' ColumnInfo has a plain format of its own: one entry a column from column 1 on, entries split by
-' "|", each "name,caption,width"; a column shows the DataSource field of its name. StyleInfo is
-' kept as given and not applied.
+' "|", each "name,caption,width", a width of 0 hiding the column; a column shows the DataSource
+' field of its name. StyleInfo is kept as given and not applied.
 
 Public Enum AllowDraggingEnum
     None
@@ -97,7 +97,9 @@ Public Class C1FlexGrid
             Columns.Clear()
             For Each entry As String In value.Split("|"c)
                 Dim parts() As String = entry.Split(","c)
-                Columns.Add(New Column With {.Name = parts(0), .DataPropertyName = parts(0), .HeaderText = parts(1), .Width = CInt(parts(2))})
+                Dim col As New Column With {.Name = parts(0), .DataPropertyName = parts(0), .HeaderText = parts(1), .Visible = CInt(parts(2)) > 0}
+                If col.Visible Then col.Width = CInt(parts(2))
+                Columns.Add(col)
             Next
         End Set
     End Property

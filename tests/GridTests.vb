@@ -23,6 +23,7 @@ Public Class GridTests
                        Assert.Equal("宅配便", frm.frgGrid1(1, "kamotsu_sho_name"))
                        Assert.Equal("クール便", frm.frgGrid1(2, "kamotsu_sho_name"))
                        Assert.Equal("01-002-3-4", frm.frgGrid1(2, "biz32"))
+                       Assert.Equal("P2", New MemberDataFunctions(frm).GetGridMemberFarPdtData(2).Rows(0)("kamotsu_sho_cd"))
                    End Sub)
     End Sub
 

@@ -281,12 +281,13 @@ Public Class MemberDataEditForm
             ' on row 3 has Name "3".
             rowNo = Convert.ToInt32(CType(sender, Button).Name)
 
-            Dim frm As New FrmT070MemberBchShpLnkageDic(CType(frgGrid2(rowNo, "com_member_id"), String), CType(frgGrid2(rowNo, "com_pc_id"), String), CType(frgGrid2(rowNo, "login_user_id"), String))
-            frm.ShowDialog()
+            Using frm As New FrmT070MemberBchShpLnkageDic(CType(frgGrid2(rowNo, "com_member_id"), String), CType(frgGrid2(rowNo, "com_pc_id"), String), CType(frgGrid2(rowNo, "login_user_id"), String))
+                frm.ShowDialog()
+            End Using
             ' The form is shown again after the modal dialog closes.
             Me.Show()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -298,11 +299,12 @@ Public Class MemberDataEditForm
 
             rowNo = Convert.ToInt32(CType(sender, Button).Name)
 
-            Dim frm As New FrmT070MemberHndlngPlcLnkageDic(CType(frgGrid2(rowNo, "com_member_id"), String), CType(frgGrid2(rowNo, "com_pc_id"), String), CType(frgGrid2(rowNo, "login_user_id"), String))
-            frm.ShowDialog()
+            Using frm As New FrmT070MemberHndlngPlcLnkageDic(CType(frgGrid2(rowNo, "com_member_id"), String), CType(frgGrid2(rowNo, "com_pc_id"), String), CType(frgGrid2(rowNo, "login_user_id"), String))
+                frm.ShowDialog()
+            End Using
             Me.Show()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

@@ -1,372 +1,322 @@
-Imports Byd.Connection
-Imports jp.pelrora.LabelPrintClient.Z01I01V01
-Imports jp.pelrora.LabelPrintClient.Z01I01V01.Entity
-Imports jp.pelrora.LabelPrintClient.Z01I01V01.Utility
+Imports jp.pelrora.LabelPrintClient.Z01I01V01.Utility.Core
+Imports jp.pelrora.LabelPrintClient.Z01I01V01.Forms
+Imports jp.pelrora.LabelPrintClient.Z01I01V01.Utility.Component
+Imports jp.pelrora.LabelPrintClient.Z01I01V01.Configuration
+Imports jp.pelrora.LabelPrintClient.Z01I01V01.Controls
+Imports System.Windows.Forms
+Imports System.Collections
 
-''' <summary>
-''' 04_095_DB操作
-''' </summary>
-''' <remarks></remarks>
-Public Class EntT070MemberBchShpLnkageDic
-    Inherits T070MemberBchShpLnkageDic
 
-    ''' <summary>
-    ''' Returns the branch-shop links of one member, PC and login user that are valid on
-    ''' StartYmd. The three IDs come from the caller, not from SystemContext.
-    ''' </summary>
-    Public Function GetMemberBchShpLnkageData(ByVal argMemberId As String, _
-                                             ByVal argPcId As String, _
-                                             ByVal argLoginUserId As String _
-                                             ) As DataTable
-        Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
-        Dim query As PreparedQuery = Nothing
-        Dim sql As New Text.StringBuilder
-        Dim StartYmd As String
-        Try
-            StartYmd = SqlHelper.ConvertSqlDataToLng()
-            ' Each fragment starts with a space so that pieces never run together. AppendLine
-            ' below also adds a line break, which SQL treats as whitespace.
-            sql.Append(" SELECT                                          ")
-            sql.Append(" T070MemberBchShpLnkageDic.lin_shop_cop_cd       ")
-            sql.Append(" ,T070MemberBchShpLnkageDic.lin_shop_cd          ")
-            sql.Append(" ,T070MemberBchShpLnkageDic.lin_shop_nm")
-            sql.Append(" ,T070MemberBchShpLnkageDic.biz32_a              ")
-            sql.Append(" ,T070MemberBchShpLnkageDic.biz32_b              ")
-            sql.Append(" ,T070MemberBchShpLnkageDic.biz32_c              ")
-            sql.Append(" ,T070MemberBchShpLnkageDic.biz32_d              ")
-            sql.Append(" ,T070MemberBchShpLnkageDic.biz32_e              ")
-            sql.Append(" FROM T070MemberBchShpLnkageDic                                         ")
-            ' 1=1 lets every following filter begin with AND.
-            sql.Append(" WHERE 1=1                                               ")
+Public Class MemberDataEditForm
+    Inherits Z01I01V01.Forms.BaseSubForm
 
-            sql.AppendLine(" AND T070MemberBchShpLnkageDic.com_member_id = " & SqlHelper.GetSqlCharForString(argMemberId))
-            sql.AppendLine(" AND T070MemberBchShpLnkageDic.com_pc_id = " & SqlHelper.GetSqlCharForString(argPcId))
-            sql.AppendLine(" AND T070MemberBchShpLnkageDic.login_user_id = " & SqlHelper.GetSqlCharForString(argLoginUserId))
-            ' StartYmd is spliced in without quotes. Both bounds are inclusive, so a record is
-            ' still kept on its first and on its last day.
-            sql.Append(" AND T070MemberBchShpLnkageDic.apl_stt_ymd <=" & StartYmd & "")
-            sql.Append(" AND T070MemberBchShpLnkageDic.apl_tmt_ymd >=" & StartYmd & "")
-            query = DataAccess.GetInstance.CreatePreparedQuery(sql.ToString)
-            query.Fill(dt)
 
-        Catch ex As Exception
-            Throw ex
-        Finally
-            ' Dispose runs on both success and failure. The filled dt is returned only when no
-            ' exception was raised.
-            If Not query Is Nothing Then
-                query.Dispose()
-            End If
-        End Try
-        Return dt
-    End Function
-End Class
+#Region " 定数定義 "
 
-''' <summary>
-''' DB操作
-''' </summary>
-''' <remarks></remarks>
-Public Class EntT070MemberDic
-    Inherits T070MemberDic
+    ''' <summary>画面ID</summary>
+    Public Const FORM_ID As String = "420107M21P01V01"
+    ''' <summary>画面名称</summary>
+    Public Const FORM_NM As String = "会員データ編集"
+
+#End Region
+
+#Region " フィールド "
+
+    Private frm As MemberDataEditForm = Nothing
+    Private service As MemberDataService = Nothing
+    Private fnc As MemberDataFunctions = Nothing
+
+#End Region
+
+#Region " オーバーライドメソッド "
 
     ''' <summary>
-    ''' 会員のquery
+    ''' Override Method Initialize
     ''' </summary>
     ''' <remarks></remarks>
-    Public Function GetMemberData() As DataTable
+    Protected Overrides Sub Initialize()
 
-        '戻り値用
+        MyBase.Initialize()
+
+        '画面情報、ロジックの初期化
+        service = New MemberDataService(frm)
+        m_Controls.Add(drpDbKind)
+        m_Controls.Add(drpActionKind)
+        m_Controls.Add(drpJikouStateKind)
+        m_Controls.Add(drpTelCdKind)
+        m_Controls.Add(drpFukusuModeKind)
+        m_Controls.Add(frgGrid1)
+        m_Controls.Add(frgGrid2)
+        m_Controls.Add(btnLogin)
+        m_Controls.Add(btnExit)
+        Member.Text = SystemContext.ComMemberID
+        ' With no login group, the group line is hidden. The user line moves up 20 pixels, from
+        ' y=80 to y=60, to fill the gap.
+        If SystemContext.LoginGroupID.Trim = String.Empty Then
+            lblGroup.Visible = False
+            GroupName.Visible = False
+            lblUserNM.Location = New System.Drawing.Point(lblUserNM.Location.X, lblUserNM.Location.Y - 20)
+            UserID.Location = New System.Drawing.Point(UserID.Location.X, UserID.Location.Y - 20)
+        Else
+            GroupName.Text = SystemContext.LoginGroupNM
+        End If
+        Me.Text = FORM_NM
+        UserID.Text = SystemContext.LoginUserNM
+    End Sub
+
+    Protected Overrides Sub InitializeForm()
+        MyBase.InitializeForm()
+
+        ''全てのコントロールクリア
+        Me.ClearControlsValue()
+
+        '画面セット
+        drpDbKind.SetItems()
+        drpActionKind.SetItems()
+        drpFukusuModeKind.SetItems()
+        drpJikouStateKind.SetItems()
+        drpTelCdKind.SetItems()
+        btnLogin.Visible = False
+        ' The dropdowns were filled by SetItems above, before the grids are loaded. The ledger
+        ' codes set as SelectedValue below need those items to exist.
+        InitializeMemberDicGrid()
+        InitializeMemberFarPdtGrid()
+        InitializeMemberLinGrid()
+    End Sub
+
+#End Region
+
+#Region " コンストラクタ "
+
+    ''' <summary>
+    ''' コンストラクタ
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub New()
+
+        'この呼び出しは、Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+        'アプリケーション個別初期化処理.
+        If SystemContext.Initialize = False Then
+            ' If SystemContext.Initialize fails, the constructor returns before service and fnc
+            ' are created, and both stay Nothing.
+            Exit Sub
+        End If
+
+        '画面情報、ロジックの初期化
+        service = New MemberDataService(frm)
+        fnc = New MemberDataFunctions(frm)
+    End Sub
+
+#End Region
+
+#Region " 初期データを設定する "
+    Private Sub InitializeMemberDicGrid()
         Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
-        Dim query As PreparedQuery = Nothing
-        Dim sql As New Text.StringBuilder
-        Dim StartYmd As String
+        dt = service.GetMemberData()
 
-        '取得項目の設定
-        Try
-            ' Reads the member row for the SystemContext member and PC that is valid on
-            ' StartYmd, together with the terminal name from T060LPMemberTmlIfm.
-            StartYmd = SqlHelper.ConvertSqlDataToLng()
-            sql.Append(" SELECT                            ")
-            sql.Append(vbTab & "    com_member_id" & vbTab & "      " & vbTab & "      ")
-            sql.Append("," & vbTab & "com_pc_id" & vbTab & "      " & vbTab & "      " & vbTab & "  ")
-            sql.Append("," & vbTab & "apl_stt_ymd" & vbTab & "      " & vbTab & "      " & vbTab & "  ")
-            sql.Append("," & vbTab & "apl_tmt_ymd" & vbTab & "      " & vbTab & "      " & vbTab & "  ")
-            sql.Append("," & vbTab & "pc_discrm_cd" & vbTab & "      " & vbTab & "      ")
-            sql.Append("," & vbTab & "trd_stop_kbn" & vbTab & "      " & vbTab & "      ")
-            sql.Append("," & vbTab & "platform_id" & vbTab & "      " & vbTab & "      " & vbTab & "  ")
-            sql.Append("," & vbTab & "db_sbt" & vbTab & "      " & vbTab & "      " & vbTab & "      ")
-            sql.Append("," & vbTab & "env_kbn" & vbTab & "      " & vbTab & "      " & vbTab & "      ")
-            sql.Append("," & vbTab & "acd_status_lbk_xst" & vbTab & "          ")
-            sql.Append("," & vbTab & "tel_dic_use_kbn" & vbTab & "              ")
-            sql.Append("," & vbTab & "mlt_add_mode_kbn" & vbTab & "          ")
-            sql.Append("," & vbTab & "cst_xst" & vbTab & "                      ")
-            sql.Append("," & vbTab & "cst_biko" & vbTab & "                  ")
-            sql.Append("," & vbTab & "toroku_ymd" & vbTab & "                  ")
-            sql.Append("," & vbTab & "koshin_ymd                    ")
-            sql.Append("," & vbTab & "koshin_login_group_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "koshin_login_user_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "ClientPslCptNme" & vbTab & "      ")
-            sql.Append(" FROM T070MemberDic                ")
-            ' The terminal date test sits in the ON clause rather than in WHERE. A member with
-            ' no currently valid T060LPMemberTmlIfm row is therefore still returned, with
-            ' ClientPslCptNme as NULL. Moving this test into WHERE would drop that member row.
-            ' The date here comes from the database server's clock, not from StartYmd.
-            sql.Append(" LEFT OUTER JOIN  T060LPMemberTmlIfm ")
-            sql.Append(" ON (T060LPMemberTmlIfm.LblPrtMemberNum = T070MemberDic.com_member_id ")
-            sql.Append(" AND T070MemberDic.com_pc_id = T060LPMemberTmlIfm.ClientPslCptIds  ")
+        'コンボボックスの非表示
+        drpDbKind.Visible = False
+        drpActionKind.Visible = False
+        drpJikouStateKind.Visible = False
+        drpTelCdKind.Visible = False
+        drpFukusuModeKind.Visible = False
+        ' Only the first returned row is used. When no row comes back, every field is cleared.
+        If dt.Rows.Count > 0 Then
+            Dim dr As DataRow = dt.Rows(0)
+            'DB情報をを画面に設定
+            drpDbKind.SelectedValue = ReplaceNullValueAsString(dr.Item("db_sbt"), String.Empty)
+            drpActionKind.SelectedValue = ReplaceNullValueAsString(dr.Item("env_kbn"), String.Empty)
+            drpJikouStateKind.SelectedValue = ReplaceNullValueAsString(dr.Item("acd_status_lbk_xst"), String.Empty)
+            drpTelCdKind.SelectedValue = ReplaceNullValueAsString(dr.Item("tel_dic_use_kbn"), String.Empty)
+            ' These three setting rows are hidden only when a ledger row exists. With no data they
+            ' stay visible but empty.
+            tel_dic_use_kbn.Visible = False
+            lblTelCdKind.Visible = False
+            acd_status_lbk_xst.Visible = False
+            lblJikouStateKind.Visible = False
+            mlt_add_mode_kbn.Visible = False
+            lblFukusuModeKind.Visible = False
+            drpFukusuModeKind.SelectedValue = ReplaceNullValueAsString(dr.Item("mlt_add_mode_kbn"), String.Empty)
+            lblComMemberId.Text = ReplaceNullValueAsString(dr.Item("com_member_id"), String.Empty)
+            lblPcId.Text = ReplaceNullValueAsString(dr.Item("com_pc_id"), String.Empty)
 
-            ' SQLType 0 takes the Access form and any other value takes the SQL Server form.
-            ' Both give an eight-character yyyymmdd string, compared as text with RcdAplSttYmd
-            ' and RcdAplTmtYmd. Those columns must hold the same fixed-width format.
-            If Configuration.SystemContext.SysInfo.SQLType = 0 Then
-                ' In Access's Format, mm means month and nn means minutes, so this yields
-                ' yyyymmdd.
-                sql.Append(" AND Format(now(), 'yyyymmdd') BETWEEN RcdAplSttYmd AND RcdAplTmtYmd ")
+
+            ' The dropdowns are hidden and serve only to turn stored codes into display text.
+            ' These labels copy that text and must be set after SelectedValue.
+            lblDbKind.Text = drpDbKind.Text
+            lblActionKind.Text = drpActionKind.Text
+            lblJikouStateKind.Text = drpJikouStateKind.Text
+            lblTelCdKind.Text = drpTelCdKind.Text
+            lblFukusuModeKind.Text = drpFukusuModeKind.Text
+            lblPcName.Text = ReplaceNullValueAsString(dr.Item("ClientPslCptNme"), String.Empty)
+        Else
+            drpDbKind.SelectedValue = String.Empty
+            drpActionKind.SelectedValue = String.Empty
+            drpJikouStateKind.SelectedValue = String.Empty
+            drpTelCdKind.SelectedValue = String.Empty
+            drpFukusuModeKind.SelectedValue = String.Empty
+            lblComMemberId.Text = String.Empty
+            lblPcId.Text = String.Empty
+
+            lblDbKind.Text = String.Empty
+            lblActionKind.Text = String.Empty
+            lblJikouStateKind.Text = String.Empty
+            lblTelCdKind.Text = String.Empty
+            lblFukusuModeKind.Text = String.Empty
+            lblPcName.Text = String.Empty
+
+        End If
+
+    End Sub
+
+    Private Sub InitializeMemberFarPdtGrid()
+        frgGrid1.DataSource = service.GetMemberFarPdtDicData()
+    End Sub
+
+    Private Sub InitializeMemberLinGrid()
+        ' Each DataMap is set before DataSource so that the stored codes show as names from the
+        ' combo list of that category.
+        frgGrid2.Cols("siten_ren_kahi_kbn").DataMap = fnc.GetComboHash("支店連携可否区分")
+        frgGrid2.Cols("syu_print_kahi_kbn").DataMap = fnc.GetComboHash("出荷先発行可否区分")
+        frgGrid2.Cols("syu_print_numbering_kbn").DataMap = fnc.GetComboHash("出荷先発行枠採番号区分")
+        frgGrid2.DataSource = service.GetMemberLinDicData()
+
+        Dim btn As Button
+        Dim btn2 As Button
+
+        ' Row 0 is the grid's header row, so buttons are created from row 1. Each button's Name
+        ' holds its row index as text, which the click handlers parse back to find the row.
+        For cnt As Integer = 1 To frgGrid2.Rows.Count - 1
+            btn = New Button
+            btn2 = New Button
+            btn.Name = cnt.ToString
+            btn.Text = "参照"
+            btn2.Name = cnt.ToString
+            btn2.Text = "参照"
+            ' The first button is hosted in column 1 and opens the branch link dialog; the second
+            ' is hosted in column 2 and opens the shipping-point link dialog.
+            _al.Add(New HostedControlClass(Me.frgGrid2, btn, cnt, 1))
+            AddHandler btn.Click, AddressOf FlexGridButton_Click
+            _al.Add(New HostedControlClass(Me.frgGrid2, btn2, cnt, 2))
+            AddHandler btn2.Click, AddressOf FlexGridButton_Click1
+        Next
+    End Sub
+
+#End Region
+
+#Region "コントロール共通プロパティ取得"
+    ''' <summary>
+    ''' コントロールより、共通プロパティを取得する.
+    ''' </summary>
+    ''' <param name="control"></param>
+    ''' <returns>共通プロパティ文字列</returns>
+    ''' <remarks>対象コントロール以外が入力された場合は空文字返却</remarks>
+    Private Function ControlComGetter(ByVal control As IControlEx) As String
+        ' Types are matched exactly, so a class derived from one of these controls falls through
+        ' and returns "".
+        If control.GetType.Equals(GetType(EditText)) Then
+            'EditTextの場合
+            Return CType(control, EditText).Text
+        ElseIf control.GetType.Equals(GetType(EditNumber)) Then
+            'EditNumberの場合
+            Return CType(control, EditNumber).Text
+        ElseIf control.GetType.Equals(GetType(EditDate)) Then
+            'EditDateの場合
+            Return CType(control, EditDate).Text
+
+        ElseIf control.GetType.Equals(GetType(DropDown)) Then
+            'DropDownの場合
+            If CType(control, DropDown).SelectedValue Is Nothing Then
+                Return ""
             Else
-                ' CONVERT style 112 yields yyyymmdd, and varchar(8) holds exactly those eight
-                ' characters.
-                sql.Append(" AND CONVERT(varchar(8), GETDATE(), 112) BETWEEN RcdAplSttYmd AND RcdAplTmtYmd ")
+                Return CType(control, DropDown).SelectedValue.ToString
             End If
-            sql.Append(" ) ")
-
-            sql.Append(" WHERE 1=1                         ")
-
-            sql.Append(" AND com_member_id = " & SqlHelper.GetSqlCharForString(Configuration.SystemContext.ComMemberID))
-
-            sql.Append(" AND com_pc_id = " & SqlHelper.GetSqlCharForString(Configuration.SystemContext.ComPcID))
-
-            sql.Append(" AND T070MemberDic.apl_stt_ymd <=" & StartYmd & "")
-            sql.Append(" AND T070MemberDic.apl_tmt_ymd >=" & StartYmd & "")
-
-            query = DataAccess.GetInstance.CreatePreparedQuery(sql.ToString)
-            query.Fill(dt)
-        Catch ex As Exception
-            Throw ex
-        Finally
-            If Not query Is Nothing Then
-                query.Dispose()
+        ElseIf control.GetType.Equals(GetType(CheckBoxEx)) Then
+            ' A checkbox reports "1" when checked and "0" when not.
+            If CType(control, CheckBoxEx).Checked = True Then
+                Return "1"
+            Else
+                Return "0"
             End If
-        End Try
-
-        Return dt
+        Else
+            Return ""
+        End If
     End Function
 
-End Class
+    Private Sub frgGrid_AfterEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles frgGrid.AfterEdit
 
-Public Class EntT070MemberFarPdtDic
+    End Sub
+#End Region
 
-    ''' <summary>
-    ''' Returns the freight products of the SystemContext member and PC with origin name,
-    ''' product name and joined biz32 code. Rows are sorted by member, PC, origin and product
-    ''' code.
-    ''' </summary>
-    Public Function GetMemberFarPdtDicData() As DataTable
-
-        '戻り値用
-        Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
-        Dim query As PreparedQuery = Nothing
-        Dim sql As New Text.StringBuilder
-        Dim StartYmd As String
-
-        '取得項目の設定
-        Try
-            StartYmd = SqlHelper.ConvertSqlDataToLng()
-            sql.Append(" SELECT                                                                 ")
-            sql.Append(" T070MemberFarPdtDic.com_member_id  as [com_member_id]                  ")
-            sql.Append(",T070MemberFarPdtDic.com_pc_id  as [com_pc_id]                          ")
-            sql.Append(",T070MemberFarPdtDic.far_mot_cd  as [far_mot_cd]                        ")
-            sql.Append(",T070MemberFarDic.mot_far_nm  as [mot_far_nm]                           ")
-            sql.Append(",T070MemberFarPdtDic.kamotsu_sho_cd    as [kamotsu_sho_cd]              ")
-            sql.Append(",T070CodMst.code_nm as [kamotsu_sho_name]                               ")
-            ' The four code parts are joined with '-', so parts 01, 002, 3 and 4 give
-            ' 01-002-3-4. With +, a NULL in any part makes the whole biz32 NULL.
-            sql.Append(",T070MemberFarPdtDic.ent_cod + '-'                                      ")
-            sql.Append("    + T070MemberFarPdtDic.bes_cod + '-'                                 ")
-            sql.Append("    + T070MemberFarPdtDic.dep001_cod + '-'                              ")
-            sql.Append("    + T070MemberFarPdtDic.dep002_cod   as [biz32]                       ")
-            sql.Append(" FROM T070MemberFarPdtDic                                               ")
-            ' These comma joins are inner joins. A product row comes back only if its freight
-            ' origin in T070MemberFarDic is also valid on StartYmd. Its kamotsu_sho_cd must
-            ' also have an entry in T070CodMst under the label-print product code class.
-            ' Otherwise the product is left out without notice.
-            sql.Append(" ,T070MemberFarDic                                                      ")
-            sql.Append(" ,T070CodMst                                                            ")
-            sql.Append(" WHERE 1=1                                                              ")
-            sql.Append(" AND T070MemberFarPdtDic.com_member_id = " & SqlHelper.GetSqlCharForString(Configuration.SystemContext.ComMemberID))
-            sql.Append(" AND T070MemberFarPdtDic.com_pc_id = " & SqlHelper.GetSqlCharForString(Configuration.SystemContext.ComPcID))
-            sql.Append(" AND T070MemberFarPdtDic.com_member_id = T070MemberFarDic.com_member_id ")
-            sql.Append(" AND T070MemberFarPdtDic.com_pc_id = T070MemberFarDic.com_pc_id         ")
-            sql.Append(" AND T070MemberFarPdtDic.far_mot_cd = T070MemberFarDic.far_mot_cd       ")
-            sql.Append(" AND T070MemberFarPdtDic.apl_stt_ymd <=" & StartYmd & "")
-            sql.Append(" AND T070MemberFarPdtDic.apl_tmt_ymd >=" & StartYmd & "")
-            sql.Append(" AND T070MemberFarDic.apl_stt_ymd <=" & StartYmd & "")
-            sql.Append(" AND T070MemberFarDic.apl_tmt_ymd >=" & StartYmd & "")
-            ' Every T070CodMst row with this syscode1 and code_no gives its own output row. If
-            ' a code appears twice within this class, the product is listed twice.
-            sql.Append(" AND T070CodMst.syscode1 = 'ラベル印字商品コード'                       ")
-            sql.Append(" AND T070CodMst.code_no = T070MemberFarPdtDic.kamotsu_sho_cd            ")
-            ' This fragment has no leading space. The padding at the end of the previous
-            ' fragment keeps ORDER BY from running into kamotsu_sho_cd.
-            sql.Append("ORDER BY                                                                ")
-            sql.Append(" T070MemberFarPdtDic.com_member_id                                      ")
-            sql.Append(",T070MemberFarPdtDic.com_pc_id                                          ")
-            sql.Append(",T070MemberFarPdtDic.far_mot_cd                                         ")
-            sql.Append(",T070MemberFarPdtDic.kamotsu_sho_cd                                     ")
-            query = DataAccess.GetInstance.CreatePreparedQuery(sql.ToString)
-            query.Fill(dt)
-        Catch ex As Exception
-            Throw ex
-        Finally
-            If Not query Is Nothing Then
-                query.Dispose()
-            End If
-        End Try
-
-        Return dt
-
-    End Function
-
-End Class
-
-Public Class EntT070MemberHndlngPlcLnkageDic
-    Inherits T070MemberHndlngPlcLnkageDic
+#Region " 一覧フレックスグリッドの再表示時に、再配置する "
 
     ''' <summary>
-    ''' Returns the handling-place links of the given member, PC and login user that are valid
-    ''' on StartYmd, in screen display order.
+    ''' グリッド上に配置したホストコントロールの再配置.
     ''' </summary>
-    Public Function GetMemberHndlngPlcLnkageData(ByVal com_member_id As String, _
-                                             ByVal com_pc_id As String, _
-                                             ByVal login_user_id As String _
-                                             ) As DataTable
-        Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
-        Dim query As PreparedQuery = Nothing
-        Dim sql As New Text.StringBuilder
-        Dim StartYmd As String
-        Try
-            StartYmd = SqlHelper.ConvertSqlDataToLng()
-            sql.Append(" SELECT                                                  ")
+    ''' <remarks>グリッドのタイミングに同期して実行される. setされたコントロールを
+    ''' ホストしているグリッドのイベントを補足するために、グリッドインスタンスを保持し
+    ''' そのインスタンスのイベントに割り込む.一覧グリッドを使用する際には必ず実装</remarks>
+    Private Sub FlexGridEx2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles frgGrid2.Paint
+        ' Hosted buttons do not move with the grid by themselves. Every entry in _al is
+        ' repositioned on each paint so the buttons follow scrolling and resizing.
+        For Each hc As HostedControlClass In _al
+            hc.UpdatePosition()
+        Next
+    End Sub
 
-            sql.Append(vbTab & "    com_member_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "com_pc_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "login_user_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "syu_com_member_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "syu_com_pc_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "syu_login_user_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "syu_com_member_nm" & vbTab & "      ")
-            sql.Append("," & vbTab & "syu_login_user_nm" & vbTab & "      ")
-            sql.Append("," & vbTab & "apl_stt_ymd" & vbTab & "      ")
-            sql.Append("," & vbTab & "apl_tmt_ymd" & vbTab & "      ")
-            sql.Append("," & vbTab & "toroku_ymd" & vbTab & "      ")
-            sql.Append("," & vbTab & "koshin_ymd" & vbTab & "      ")
-            sql.Append("," & vbTab & "koshin_login_group_id" & vbTab & "      ")
-            sql.Append("," & vbTab & "koshin_login_user_id" & vbTab & "      ")
+    Private _al As New ArrayList
 
-            sql.Append(" FROM T070MemberHndlngPlcLnkageDic                                         ")
-            sql.Append(" WHERE 1=1                                               ")
+#End Region
 
-            sql.Append(" AND com_member_id = " & SqlHelper.GetSqlCharForString(com_member_id))
-            sql.Append(" AND com_pc_id = " & SqlHelper.GetSqlCharForString(com_pc_id))
-            sql.Append(" AND login_user_id = " & SqlHelper.GetSqlCharForString(login_user_id))
-            sql.Append(" AND T070MemberHndlngPlcLnkageDic.apl_stt_ymd <=" & StartYmd & "")
-            sql.Append(" AND T070MemberHndlngPlcLnkageDic.apl_tmt_ymd >=" & StartYmd & "")
+#Region " 一覧ボタンコントロールのClickメソッド "
 
-            ' ScrLstDspOrdNum is not selected; it only fixes the order of the rows the caller
-            ' gets.
-            sql.Append(" ORDER BY ScrLstDspOrdNum ")
-            query = DataAccess.GetInstance.CreatePreparedQuery(sql.ToString)
-            query.Fill(dt)
-
-        Catch ex As Exception
-            Throw ex
-        Finally
-            If Not query Is Nothing Then
-                query.Dispose()
-            End If
-        End Try
-        Return dt
-    End Function
-End Class
-
-''' <summary>
-''' DB操作
-''' </summary>
-''' <remarks></remarks>
-Public Class EntT070MemberLinDic
-    Inherits T070MemberLinDic
-
-    ''' <summary>
-    ''' 会員のquery
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public Function GetMemberLinDicData() As DataTable
-
-        '戻り値用
-        Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
-        Dim query As PreparedQuery = Nothing
-        Dim sql As New Text.StringBuilder
-        Dim StartYmd As String
-
-        '取得項目の設定
-        sql.Append(" SELECT                                                  ")
-        ' The constant columns [選択] and update_kbn give every row a string preset to '0', so
-        ' the table carries them for the caller to change per row. They are not read from any
-        ' stored column.
-        sql.Append(" '0' as [選択]                                           ")
-        sql.Append(",T070MemberLinDic.com_member_id as [com_member_id]             ")
-        sql.Append(",T070MemberLinDic.com_pc_id as [com_pc_id]                     ")
-        sql.Append(",T070MemberLinDic.login_user_id        ")
-        sql.Append(",T070MemberLinDic.apl_stt_ymd    ")
-        sql.Append(",T070MemberLinDic.apl_tmt_ymd          ")
-        sql.Append(",T070MemberLinDic.login_user_nm           ")
-        sql.Append(",T070MemberLinDic.far_mot_cd            ")
-        sql.Append(",T070MemberFarDic.mot_far_nm            ")
-        sql.Append(",T070MemberLinDic.siten_ren_kahi_kbn          ")
-        sql.Append(",T070MemberLinDic.syu_print_kahi_kbn        ")
-        sql.Append(",T070MemberLinDic.toroku_ymd        ")
-        sql.Append(",T070MemberLinDic.koshin_ymd        ")
-        sql.Append(",T070MemberLinDic.koshin_login_group_id        ")
-        sql.Append(",T070MemberLinDic.koshin_login_user_id        ")
-        sql.Append(",'0' as [update_kbn]             ")
-
-        sql.Append(" FROM T070MemberLinDic                                         ")
-        sql.Append(" ,T070MemberFarDic                                                      ")
-        sql.Append(" WHERE 1=1                                               ")
-
-        sql.Append(" AND T070MemberLinDic.com_member_id = " & SqlHelper.GetSqlCharForString(Configuration.SystemContext.ComMemberID))
-        sql.Append(" AND T070MemberLinDic.com_pc_id = " & SqlHelper.GetSqlCharForString(Configuration.SystemContext.ComPcID))
-        ' Here the SQL is built outside Try. A failure at this point skips the Finally, but
-        ' query is still Nothing then.
-        StartYmd = SqlHelper.ConvertSqlDataToLng()
-        sql.Append(" AND T070MemberLinDic.apl_stt_ymd <=" & StartYmd & "")
-        sql.Append(" AND T070MemberLinDic.apl_tmt_ymd >=" & StartYmd & "")
-        ' This is an inner join on T070MemberFarDic. A login user whose far_mot_cd has no
-        ' origin valid on StartYmd is not returned.
-        sql.Append(" AND T070MemberLinDic.com_member_id = T070MemberFarDic.com_member_id ")
-        sql.Append(" AND T070MemberLinDic.com_pc_id = T070MemberFarDic.com_pc_id         ")
-        sql.Append(" AND T070MemberLinDic.far_mot_cd = T070MemberFarDic.far_mot_cd       ")
-        sql.Append(" AND T070MemberFarDic.apl_stt_ymd <=" & StartYmd & "")
-        sql.Append(" AND T070MemberFarDic.apl_tmt_ymd >=" & StartYmd & "")
+    Private Sub FlexGridButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim rowNo As Integer
 
         Try
 
-            query = DataAccess.GetInstance.CreatePreparedQuery(sql.ToString)
-            query.Fill(dt)
+            ' Name was set to the row index when the button was created. For example, the button
+            ' on row 3 has Name "3".
+            rowNo = Convert.ToInt32(CType(sender, Button).Name)
+
+            Using frm As New FrmT070MemberBchShpLnkageDic(CType(frgGrid2(rowNo, "com_member_id"), String), CType(frgGrid2(rowNo, "com_pc_id"), String), CType(frgGrid2(rowNo, "login_user_id"), String))
+                frm.ShowDialog()
+            End Using
+            ' The form is shown again after the modal dialog closes.
+            Me.Show()
         Catch ex As Exception
-            Throw ex
-        Finally
-            If Not query Is Nothing Then
-                query.Dispose()
-            End If
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
-        Return dt
+    End Sub
 
-    End Function
+    Private Sub FlexGridButton_Click1(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim rowNo As Integer
+
+        Try
+
+            rowNo = Convert.ToInt32(CType(sender, Button).Name)
+
+            Using frm As New FrmT070MemberHndlngPlcLnkageDic(CType(frgGrid2(rowNo, "com_member_id"), String), CType(frgGrid2(rowNo, "com_pc_id"), String), CType(frgGrid2(rowNo, "login_user_id"), String))
+                frm.ShowDialog()
+            End Using
+            Me.Show()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
+#End Region
+
+#Region " イベント "
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+#End Region
 
 End Class

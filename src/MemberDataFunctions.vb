@@ -367,7 +367,7 @@ Public Class MemberDataFunctions
         Return dt
     End Function
 
-    Public Function GetGriMemberHndlngPlcLnkageDicData(ByVal iRow As Integer) As DataTable
+    Public Function GetGridMemberBchShpLnkageDicData(ByVal iRow As Integer) As DataTable
         Dim dt As DataTable
         Dim dr As DataRow
         dt = InitMemberBchShpLnkageDicDataTable()
@@ -451,7 +451,7 @@ Public Class MemberDataFunctions
     End Function
 
     ''' <summary>
-    ''' Defines the String columns of a branch-shop link row, as GetGriMemberHndlngPlcLnkageDicData
+    ''' Defines the String columns of a branch-shop link row, as GetGridMemberBchShpLnkageDicData
     ''' copies it from the grid.
     ''' </summary>
     Public Function InitMemberBchShpLnkageDicDataTable() As DataTable
@@ -486,7 +486,7 @@ Public Class MemberDataFunctions
         Return dt
     End Function
 
-    Public Function GetGridMemberBchShpLnkageDicData(ByVal iRow As Integer) As DataTable
+    Public Function GetGridMemberHndlngPlcLnkageDicData(ByVal iRow As Integer) As DataTable
         Dim dt As DataTable
         Dim dr As DataRow
         dt = InitMemberHndlngPlcLnkageDicDataTable()

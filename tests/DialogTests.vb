@@ -24,7 +24,7 @@ Public Class DialogTests
         RunProgram(Sub(frm)
                        Dim copied As DataTable = Nothing
                        Dim rows As DataTable = ReadDialog(Of FrmT070MemberBchShpLnkageDic)(RowButtons(frm, 2)(0),
-                           Sub(dlg) copied = New MemberDataFunctions(dlg).GetGriMemberHndlngPlcLnkageDicData(1))
+                           Sub(dlg) copied = New MemberDataFunctions(dlg).GetGridMemberBchShpLnkageDicData(1))
                        Assert.Equal({"S2"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("lin_shop_cd")))
                        ' MemberDataFunctions copies a listed row out of the dialog that shows it.
                        Assert.Equal({"C1", "S2", "支店"}, {copied.Rows(0)("lin_shop_cop_cd"), copied.Rows(0)("lin_shop_cd"), copied.Rows(0)("lin_shop_nm")})
@@ -37,7 +37,7 @@ Public Class DialogTests
         RunProgram(Sub(frm)
                        Dim copied As DataTable = Nothing
                        Dim rows As DataTable = ReadDialog(Of FrmT070MemberHndlngPlcLnkageDic)(RowButtons(frm, 1)(1),
-                           Sub(dlg) copied = New MemberDataFunctions(dlg).GetGridMemberBchShpLnkageDicData(1))
+                           Sub(dlg) copied = New MemberDataFunctions(dlg).GetGridMemberHndlngPlcLnkageDicData(1))
                        Assert.Equal({"X2", "X1", "X4"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("syu_login_user_id")))
                        Assert.Equal("X2", copied.Rows(0)("syu_login_user_id"))
                    End Sub)

@@ -183,24 +183,24 @@ Public Class MemberDataEditForm
         frgGrid2.Cols("syu_print_numbering_kbn").DataMap = fnc.GetComboHash("出荷先発行枠採番号区分")
         frgGrid2.DataSource = service.GetMemberLinDicData()
 
-        Dim btn As Button
-        Dim btn2 As Button
+        Dim btnBchShp As Button
+        Dim btnHndlngPlc As Button
 
         ' Row 0 is the grid's header row, so buttons are created from row 1. Each button's Name
         ' holds its row index as text, which the click handlers parse back to find the row.
         For cnt As Integer = 1 To frgGrid2.Rows.Count - 1
-            btn = New Button
-            btn2 = New Button
-            btn.Name = cnt.ToString
-            btn.Text = "参照"
-            btn2.Name = cnt.ToString
-            btn2.Text = "参照"
-            ' The first button is hosted in column 1 and opens the branch link dialog; the second
-            ' is hosted in column 2 and opens the shipping-point link dialog.
-            _al.Add(New HostedControlClass(Me.frgGrid2, btn, cnt, 1))
-            AddHandler btn.Click, AddressOf FlexGridButton_Click
-            _al.Add(New HostedControlClass(Me.frgGrid2, btn2, cnt, 2))
-            AddHandler btn2.Click, AddressOf FlexGridButton_Click1
+            btnBchShp = New Button
+            btnHndlngPlc = New Button
+            btnBchShp.Name = cnt.ToString
+            btnBchShp.Text = "参照"
+            btnHndlngPlc.Name = cnt.ToString
+            btnHndlngPlc.Text = "参照"
+            ' The first button is hosted in column 1 and opens the branch-shop link dialog; the
+            ' second is hosted in column 2 and opens the handling-place link dialog.
+            _hostedControls.Add(New HostedControlClass(Me.frgGrid2, btnBchShp, cnt, 1))
+            AddHandler btnBchShp.Click, AddressOf btnBchShp_Click
+            _hostedControls.Add(New HostedControlClass(Me.frgGrid2, btnHndlngPlc, cnt, 2))
+            AddHandler btnHndlngPlc.Click, AddressOf btnHndlngPlc_Click
         Next
     End Sub
 
@@ -258,21 +258,21 @@ Public Class MemberDataEditForm
     ''' <remarks>グリッドのタイミングに同期して実行される. setされたコントロールを
     ''' ホストしているグリッドのイベントを補足するために、グリッドインスタンスを保持し
     ''' そのインスタンスのイベントに割り込む.一覧グリッドを使用する際には必ず実装</remarks>
-    Private Sub FlexGridEx2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles frgGrid2.Paint
-        ' Hosted buttons do not move with the grid by themselves. Every entry in _al is
-        ' repositioned on each paint so the buttons follow scrolling and resizing.
-        For Each hc As HostedControlClass In _al
+    Private Sub frgGrid2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles frgGrid2.Paint
+        ' Hosted buttons do not move with the grid by themselves. Every entry in _hostedControls
+        ' is repositioned on each paint so the buttons follow scrolling and resizing.
+        For Each hc As HostedControlClass In _hostedControls
             hc.UpdatePosition()
         Next
     End Sub
 
-    Private _al As New ArrayList
+    Private _hostedControls As New ArrayList
 
 #End Region
 
 #Region " 一覧ボタンコントロールのClickメソッド "
 
-    Private Sub FlexGridButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBchShp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim rowNo As Integer
 
         Try
@@ -292,7 +292,7 @@ Public Class MemberDataEditForm
 
     End Sub
 
-    Private Sub FlexGridButton_Click1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnHndlngPlc_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim rowNo As Integer
 
         Try

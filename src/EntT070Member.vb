@@ -19,7 +19,6 @@ Public Class EntT070MemberBchShpLnkageDic
                                              ByVal argLoginUserId As String _
                                              ) As DataTable
         Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
         Dim query As PreparedQuery = Nothing
         Dim sql As New Text.StringBuilder
         Dim StartYmd As String
@@ -78,7 +77,6 @@ Public Class EntT070MemberDic
 
         '戻り値用
         Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
         Dim query As PreparedQuery = Nothing
         Dim sql As New Text.StringBuilder
         Dim StartYmd As String
@@ -166,7 +164,6 @@ Public Class EntT070MemberFarPdtDic
 
         '戻り値用
         Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
         Dim query As PreparedQuery = Nothing
         Dim sql As New Text.StringBuilder
         Dim StartYmd As String
@@ -243,7 +240,6 @@ Public Class EntT070MemberHndlngPlcLnkageDic
                                              ByVal login_user_id As String _
                                              ) As DataTable
         Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
         Dim query As PreparedQuery = Nothing
         Dim sql As New Text.StringBuilder
         Dim StartYmd As String
@@ -307,7 +303,6 @@ Public Class EntT070MemberLinDic
 
         '戻り値用
         Dim dt As New DataTable
-        Dim dr As DataRow = Nothing
         Dim query As PreparedQuery = Nothing
         Dim sql As New Text.StringBuilder
         Dim StartYmd As String

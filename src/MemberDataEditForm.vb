@@ -113,8 +113,7 @@ Public Class MemberDataEditForm
 
 #Region " 初期データを設定する "
     Private Sub InitializeMemberDicGrid()
-        Dim dt As New DataTable
-        dt = service.GetMemberData()
+        Dim dt As DataTable = service.GetMemberData()
 
         'コンボボックスの非表示
         drpDbKind.Visible = False

@@ -415,8 +415,6 @@ Public Class MemberDataFunctions
     Public Function EmptyMemberBchShpLnkageDicDataRow() As DataTable
         Dim dt As DataTable
         Dim dr As DataRow
-        Dim strDateNow As String
-        strDateNow = Now.ToString("yyyy/MM/dd")
         dt = InitMemberBchShpLnkageDicDataTable()
 
         dr = dt.NewRow()
@@ -431,13 +429,12 @@ Public Class MemberDataFunctions
     End Function
 
     ''' <summary>
-    ''' The caller's table needs the five linkage code columns from InitMemberBchShpLnkageDicDataTable. Extra
-    ''' columns in that table are left DBNull in the new row.
+    ''' The caller's table needs the five linkage code columns from
+    ''' InitMemberBchShpLnkageDicDataTable. Extra columns in that table are left DBNull in the new
+    ''' row.
     ''' </summary>
     Public Function EmptyMemberBchShpLnkageDicDataRow(ByVal dt As DataTable) As DataTable
         Dim dr As DataRow
-        Dim strDateNow As String
-        strDateNow = Now.ToString("yyyy/MM/dd")
 
         dr = dt.NewRow()
         dr.Item("lin_shop_cop_cd") = ""

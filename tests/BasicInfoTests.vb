@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>Job 2: the basic info of today's ledger row, its codes shown by name.</summary>
+''' <summary>The basic info of today's ledger row, its codes shown by name.</summary>
 Public Class BasicInfoTests
 
     Private Const Codes As String = "INSERT INTO T070CodMst VALUES ('ＤＢ種別', '1', '', 'DB1'), ('ＤＢ種別', '2', '', 'DB2'), " &

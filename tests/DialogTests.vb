@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>Jobs 5 to 7: the 参照 buttons of a login user row open its links; 戻る ends the program.</summary>
+''' <summary>The 参照 buttons of a login user row open its links; 戻る ends the program.</summary>
 Public Class DialogTests
 
     Private Shared ReadOnly Users() As String = {

@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>Jobs 3 and 4: the freight products and login users grids.</summary>
+''' <summary>The freight products and login users grids.</summary>
 Public Class GridTests
 
     Private Const Origin As String = "INSERT INTO T070MemberFarDic VALUES ('M0000001', '0001', 'F1', '東京', 20000101, 20991231)"

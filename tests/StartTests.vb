@@ -1,7 +1,7 @@
 Imports System.Xml.Linq
 Imports Xunit
 
-''' <summary>Job 1: the program opens 会員データ編集 with the login of the settings.</summary>
+''' <summary>The program opens 会員データ編集 with the login of the settings.</summary>
 Public Class StartTests
 
     <Fact>
